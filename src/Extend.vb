@@ -75,8 +75,8 @@ Public Class MyDirectories
         End Try
     End Sub
     Public Shared Sub GetACTDirs()
+        Dim regKey As Microsoft.Win32.RegistryKey = Nothing
         Try
-            Dim regKey As Microsoft.Win32.RegistryKey
             regKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software\\ACT\\Connect", True)
             MyVariables.strACTDatabaseDir = CStr(regKey.GetValue("DatabasePath"))
             ' Drops the last four characters and appends "Data": "C:\DB\Demo.pad" gives
@@ -97,6 +97,8 @@ Public Class MyDirectories
             MyVariables.strACTInstallPath = GetInstallPath()
         Catch ex As Exception
             MessageBox.Show("ACT! Data Directory Not Found" & ex.ToString)
+        Finally
+            If Not (regKey Is Nothing) Then regKey.Close()
         End Try
     End Sub
 

@@ -105,15 +105,13 @@ Public Class MyDirectories
     Public Shared Function GetInstallPath() As String
         Const SubKey As String = "Software\Microsoft\Windows\CurrentVersion\Uninstall"
         Dim InstallPath As String
-        Dim tmpRegkey As Microsoft.Win32.RegistryKey
         ' Opened read-only. Returns an empty string when the key or its InstallPath value is
         ' missing.
         Dim regKey As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey(SubKey, False)
-        tmpRegkey = regKey
         InstallPath = String.Empty
-        If Not (tmpRegkey Is Nothing) Then
-            InstallPath = CStr(tmpRegkey.GetValue("InstallPath", ""))
-            tmpRegkey.Close()
+        If Not (regKey Is Nothing) Then
+            InstallPath = CStr(regKey.GetValue("InstallPath", ""))
+            regKey.Close()
         End If
         Return InstallPath
     End Function
